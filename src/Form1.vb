@@ -321,6 +321,20 @@ Public Class Form1
     End Sub
 
     Private Sub AxScanner1_OCRRecognized(ByVal sender As System.Object, ByVal e As AxSCANNERLib._DScannerEvents_OCRRecognizedEvent) Handles AxScanner1.OCRRecognized
+        progressBar1.Value = e.percent
+    End Sub
 
+    Private Sub chkfullpage_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chkfullpage.CheckedChanged
+        If (chkfullpage.Checked = True) Then
+            txtocrleft.Enabled = False
+            txtocrtop.Enabled = False
+            txtocrwidth.Enabled = False
+            txtocrheight.Enabled = False
+        Else
+            txtocrleft.Enabled = True
+            txtocrtop.Enabled = True
+            txtocrwidth.Enabled = True
+            txtocrheight.Enabled = True
+        End If
     End Sub
 End Class
