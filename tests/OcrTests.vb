@@ -63,16 +63,19 @@ Public Class OcrTests
         ' The form names "dictfiles", beside the program, as the folder of language data; here it holds
         ' German alone.
         Dim dictionary As String = Directory.CreateDirectory("dictfiles").FullName
-        Using h As Harness = Scanned(Harness.Words("APPLE 123"))
+        Try
             File.Copy("/usr/share/tesseract-ocr/5/tessdata/deu.traineddata", Path.Combine(dictionary, "deu.traineddata"))
-            h.Find(Of RadioButton)("optlang2").Checked = True
-            Assert.Equal("APPLE 123", SavePdf(h))
-            Assert.Equal("Save completed", h.Message)
-            h.Find(Of RadioButton)("optlang1").Checked = True
-            Assert.Null(SavePdf(h))
-            Assert.Equal("Save failed", h.Message)
-        End Using
-        Directory.Delete(dictionary, True)
+            Using h As Harness = Scanned(Harness.Words("APPLE 123"))
+                h.Find(Of RadioButton)("optlang2").Checked = True
+                Assert.Equal("APPLE 123", SavePdf(h))
+                Assert.Equal("Save completed", h.Message)
+                h.Find(Of RadioButton)("optlang1").Checked = True
+                Assert.Null(SavePdf(h))
+                Assert.Equal("Save failed", h.Message)
+            End Using
+        Finally
+            Directory.Delete(dictionary, True)
+        End Try
     End Sub
 
     <Fact>
