@@ -136,7 +136,7 @@ Public Class ViewerTests
     End Sub
 
     <Fact>
-    Public Sub DeleteRemovesTheCurrentPageAndShowsThePageOne()
+    Public Sub DeleteRemovesTheCurrentPageAndGoesBackToPageOne()
         Using h As Harness = ThreePages()
             h.GoToPage(2)
             h.Click("deleteButton")
