@@ -1,5 +1,3 @@
-Imports System.Reflection
-
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
@@ -56,7 +54,7 @@ Public Class Harness
         Return picture
     End Function
 
-    ''' <summary>A white 300 dpi side with each line of words drawn large and black.</summary>
+    ''' <summary>A white side with each line of words drawn large and black.</summary>
     Public Shared Function Words(ByVal ParamArray lines() As String) As Bitmap
         Dim picture As New Bitmap(1200, 150 * lines.Length + 100)
         Using g As Graphics = Graphics.FromImage(picture), font As New Font("DejaVu Sans", 48, GraphicsUnit.Pixel)
@@ -109,7 +107,7 @@ Public Class Harness
         Dim picture As New Bitmap(Scanner.Width, Scanner.Height)
         Using g As Graphics = Graphics.FromImage(picture)
             g.Clear(Scanner.BackColor)
-            GetType(Control).GetMethod("OnPaint", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(Scanner, {New PaintEventArgs(g, Scanner.ClientRectangle)})
+            GetType(Control).GetMethod("OnPaint", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Scanner, {New PaintEventArgs(g, Scanner.ClientRectangle)})
         End Using
         Return picture
     End Function
@@ -147,7 +145,7 @@ Public Class Harness
     ''' <summary>Presses the dialog's button of that text; a message box's text is kept first.</summary>
     Public Function Press(ByVal text As String) As Action(Of Form)
         Return Sub(dialog)
-                   Dim shown As FieldInfo = dialog.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                   Dim shown As Reflection.FieldInfo = dialog.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                    If shown IsNot Nothing Then Message = CStr(shown.GetValue(dialog))
                    dialog.Controls.OfType(Of Button)().First(Function(b) b.Text = text).PerformClick()
                End Sub
