@@ -264,10 +264,14 @@ Public Class Form1
             ' area.
             AxScanner1.OCRSetRect(0, 0, 0, 0)
         Else
-            ' Convert.ToInt16 throws on text that is not a whole number or that lies outside
-            ' -32768 to 32767.
-            AxScanner1.OCRSetRect(Convert.ToInt16(txtocrleft.Text), Convert.ToInt16(txtocrtop.Text), _
-             Convert.ToInt16(txtocrwidth.Text), Convert.ToInt16(txtocrheight.Text))
+            ' Text that is not a whole number from -32768 to 32767 is refused.
+            Dim zone(3) As Short
+            If Not (Short.TryParse(txtocrleft.Text, zone(0)) AndAlso Short.TryParse(txtocrtop.Text, zone(1)) AndAlso _
+             Short.TryParse(txtocrwidth.Text, zone(2)) AndAlso Short.TryParse(txtocrheight.Text, zone(3))) Then
+                MessageBox.Show("Zone values must be whole numbers")
+                Return
+            End If
+            AxScanner1.OCRSetRect(zone(0), zone(1), zone(2), zone(3))
         End If
 
         'Set tiff compression type
@@ -277,8 +281,13 @@ Public Class Form1
         If (checkBox1.Checked = True) Then
             AxScanner1.PDFUseJPEGCompression = True
             ' The label gives 0 to 100, but only Int16 conversion limits this value. Non-numeric
-            ' text throws.
-            AxScanner1.PDFJPEGQuality = Convert.ToInt16(textBox1.Text)
+            ' text is refused.
+            Dim quality As Short
+            If Not Short.TryParse(textBox1.Text, quality) Then
+                MessageBox.Show("Quality must be a whole number")
+                Return
+            End If
+            AxScanner1.PDFJPEGQuality = quality
         Else
             AxScanner1.PDFUseJPEGCompression = False
         End If

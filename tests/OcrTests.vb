@@ -55,6 +55,32 @@ Public Class OcrTests
             Next
             Dim text As String = SavePdf(h)
             Assert.Equal("APPLE 123", text)
+            ' A zone box that holds no whole number is refused before the save dialog.
+            h.Find(Of TextBox)("txtocrwidth").Text = "6OO"
+            h.Answer(h.Press("OK"))
+            h.Click("button1")
+            Assert.Equal("Zone values must be whole numbers", h.Message)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub PagesScannedAtAnotherDpiKeepTheirSizeWithOrWithoutJpegCompression()
+        Using h As Harness = Scanned(Harness.Words("APPLE 123"))
+            h.Scan(feeder:=False, duplex:=False, dpi:=3)
+            For Each jpeg As Boolean In {False, True}
+                h.Find(Of CheckBox)("checkBox1").Checked = jpeg
+                Assert.Equal("APPLE 123 APPLE 123", SavePdf(h))
+                Using info As Process = Process.Start(New ProcessStartInfo("pdfinfo", "-f 1 -l 2 """ & Path.Combine(Output, "out.pdf") & """") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+                    Dim sizes() As String = info.StandardOutput.ReadToEnd().Split(ControlChars.Lf).Where(Function(l) l.StartsWith("Page ") AndAlso l.Contains(" size:")).Select(Function(l) l.Substring(l.IndexOf(":"c))).ToArray()
+                    Assert.Equal(2, sizes.Length)
+                    Assert.Equal(sizes(0), sizes(1))
+                End Using
+            Next
+            ' A quality that is not a whole number is refused before the save dialog.
+            h.Find(Of TextBox)("textBox1").Text = "80%"
+            h.Answer(h.Press("OK"))
+            h.Click("button1")
+            Assert.Equal("Quality must be a whole number", h.Message)
         End Using
     End Sub
 

@@ -102,7 +102,7 @@ Public Class ScanTests
     End Sub
 
     <Fact>
-    Public Sub CaptureAreaCropsTheSideInInches()
+    Public Sub CaptureAreaCropsTheSideInInchesAndAnAreaOffItScansNothing()
         Using h As New Harness()
             ' At 200 dpi the side is 200 by 200 pixels, blue from (100, 100) on.
             h.AddSource("Feeder", 100, Harness.Side(100, 100, Color.White, New Rectangle(50, 50, 50, 50), Color.Blue))
@@ -116,6 +116,10 @@ Public Class ScanTests
             Dim shot As Bitmap = h.Snapshot()
             Assert.Equal(New Rectangle(0, 0, 60, 40), h.Drawn(shot))
             AssertNear(Color.Blue, shot.GetPixel(1, 1))
+            ' An area off the side scans nothing.
+            h.Find(Of NumericUpDown)("captureLeft").Value = 5D
+            h.Scan(False, False, dpi:=1)
+            Assert.Equal(1, h.Scanner.TotalPage)
         End Using
     End Sub
 

@@ -121,7 +121,8 @@ Public Class AxScanner
         Dim firstNew As Integer = pages.Count
         For i As Integer = 0 To files.Length - 1
             If (i < 2 OrElse FeederEnabled) AndAlso (i Mod 2 = 0 OrElse DuplexEnabled) Then
-                pages.Add(ScanSide(files(i)))
+                Dim side As Bitmap = ScanSide(files(i))
+                If side IsNot Nothing Then pages.Add(side)
             End If
         Next
         If pages.Count > firstNew Then ShowPage(firstNew)
@@ -136,6 +137,8 @@ Public Class AxScanner
             If captureArea <> RectangleF.Empty Then
                 area = Rectangle.Intersect(whole, Rectangle.Round(New RectangleF(captureArea.X * DPI, captureArea.Y * DPI, captureArea.Width * DPI, captureArea.Height * DPI)))
             End If
+            ' An area with no width or height, or off the side, scans nothing.
+            If area.Width <= 0 OrElse area.Height <= 0 Then Return Nothing
             Dim side As New Bitmap(area.Width, area.Height, If(PixelType = 2, PixelFormat.Format24bppRgb, PixelFormat.Format32bppArgb))
             side.SetResolution(DPI, DPI)
             Using g As Graphics = Graphics.FromImage(side)
@@ -395,6 +398,7 @@ Public Class AxScanner
                 Else
                     pages(i).Save(image, ImageFormat.Png)
                 End If
+                WriteResolution(image, pages(i))
                 ' The engine reads a zone file beside each image when it segments the page itself.
                 If ocrZone <> Rectangle.Empty Then
                     File.WriteAllText(Path.ChangeExtension(image, ".uzn"), String.Format("{0} {1} {2} {3} Text", ocrZone.X, ocrZone.Y, ocrZone.Width, ocrZone.Height))
@@ -402,8 +406,7 @@ Public Class AxScanner
                 images.Add(image)
             Next
             File.WriteAllLines(Path.Combine(work, "pages.txt"), images)
-            ' The PNG and JPEG files written here hold no resolution, so the engine is told the first page's.
-            Dim arguments As String = "pages.txt out -l " & Languages(language) & " --dpi " & CInt(pages(0).HorizontalResolution) & " -c tessedit_create_pdf=1"
+            Dim arguments As String = "pages.txt out -l " & Languages(language) & " -c tessedit_create_pdf=1"
             If ocrZone <> Rectangle.Empty Then arguments &= " --psm 4"
             If OCRCharFilter <> "" Then arguments &= " -c ""tessedit_char_whitelist=" & OCRCharFilter & """"
             If Directory.Exists(dictPath) Then arguments &= " --tessdata-dir """ & Path.GetFullPath(dictPath) & """"
@@ -433,6 +436,30 @@ Public Class AxScanner
             Directory.Delete(work, True)
         End Try
     End Function
+
+    ' libgdiplus writes no resolution into a PNG, nor into a JPEG's JFIF header, so the page's own is
+    ' put there: the engine sizes each page of the PDF by it.
+    Private Shared Sub WriteResolution(ByVal file As String, ByVal page As Bitmap)
+        Dim bigEndian = Function(value As UInteger) BitConverter.GetBytes(value).Reverse()
+        Dim bytes As New List(Of Byte)(IO.File.ReadAllBytes(file))
+        If Path.GetExtension(file) = ".jpg" Then
+            ' The header's unit, 1 for dots per inch, and its two 2-byte densities start at byte 13.
+            bytes.RemoveRange(13, 5)
+            bytes.InsertRange(13, {CByte(1)}.Concat(bigEndian(page.HorizontalResolution).Skip(2)).Concat(bigEndian(page.VerticalResolution).Skip(2)))
+        Else
+            ' A pHYs chunk, in pixels per metre, goes after the header chunk, which ends at byte 33.
+            Dim chunk() As Byte = System.Text.Encoding.ASCII.GetBytes("pHYs").Concat(bigEndian(page.HorizontalResolution / 0.0254)).Concat(bigEndian(page.VerticalResolution / 0.0254)).Concat({CByte(1)}).ToArray()
+            Dim crc As UInteger = &HFFFFFFFFUI
+            For Each b As Byte In chunk
+                crc = crc Xor b
+                For bit As Integer = 1 To 8
+                    crc = If((crc And 1UI) = 1UI, (crc >> 1) Xor &HEDB88320UI, crc >> 1)
+                Next
+            Next
+            bytes.InsertRange(33, bigEndian(9).Concat(chunk).Concat(bigEndian(crc Xor &HFFFFFFFFUI)))
+        End If
+        IO.File.WriteAllBytes(file, bytes.ToArray())
+    End Sub
 
 #End Region
 
