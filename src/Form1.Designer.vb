@@ -112,7 +112,7 @@ Partial Class Form1
         Me.updateButton = New System.Windows.Forms.Button()
         Me.TwainRadioButton = New System.Windows.Forms.RadioButton()
         Me.label14 = New System.Windows.Forms.Label()
-        Me.manulRadioButton = New System.Windows.Forms.RadioButton()
+        Me.manualRadioButton = New System.Windows.Forms.RadioButton()
         Me.goToPageButton = New System.Windows.Forms.Button()
         Me.pageNumericUpDown = New System.Windows.Forms.NumericUpDown()
         Me.label13 = New System.Windows.Forms.Label()
@@ -1033,17 +1033,17 @@ Partial Class Form1
         Me.label14.Text = "Any change only valid on current view, you need press this button to update image " & _
             "buffer when you have multipage image buffer"
         '
-        'manulRadioButton
+        'manualRadioButton
         '
-        Me.manulRadioButton.AutoSize = True
-        Me.manulRadioButton.Checked = True
-        Me.manulRadioButton.Location = New System.Drawing.Point(6, 18)
-        Me.manulRadioButton.Name = "manulRadioButton"
-        Me.manulRadioButton.Size = New System.Drawing.Size(82, 16)
-        Me.manulRadioButton.TabIndex = 0
-        Me.manulRadioButton.TabStop = True
-        Me.manulRadioButton.Text = "Manual Select"
-        Me.manulRadioButton.UseVisualStyleBackColor = True
+        Me.manualRadioButton.AutoSize = True
+        Me.manualRadioButton.Checked = True
+        Me.manualRadioButton.Location = New System.Drawing.Point(6, 18)
+        Me.manualRadioButton.Name = "manualRadioButton"
+        Me.manualRadioButton.Size = New System.Drawing.Size(82, 16)
+        Me.manualRadioButton.TabIndex = 0
+        Me.manualRadioButton.TabStop = True
+        Me.manualRadioButton.Text = "Manual Select"
+        Me.manualRadioButton.UseVisualStyleBackColor = True
         '
         'goToPageButton
         '
@@ -1280,7 +1280,7 @@ Partial Class Form1
         Me.groupBox1.Controls.Add(Me.label1)
         Me.groupBox1.Controls.Add(Me.imageSourceComboBox)
         Me.groupBox1.Controls.Add(Me.TwainRadioButton)
-        Me.groupBox1.Controls.Add(Me.manulRadioButton)
+        Me.groupBox1.Controls.Add(Me.manualRadioButton)
         Me.groupBox1.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.groupBox1.Location = New System.Drawing.Point(8, 11)
         Me.groupBox1.Name = "groupBox1"
@@ -1481,7 +1481,7 @@ Partial Class Form1
     Private WithEvents updateButton As System.Windows.Forms.Button
     Private WithEvents TwainRadioButton As System.Windows.Forms.RadioButton
     Private WithEvents label14 As System.Windows.Forms.Label
-    Private WithEvents manulRadioButton As System.Windows.Forms.RadioButton
+    Private WithEvents manualRadioButton As System.Windows.Forms.RadioButton
     Private WithEvents goToPageButton As System.Windows.Forms.Button
     Private WithEvents pageNumericUpDown As System.Windows.Forms.NumericUpDown
     Private WithEvents label13 As System.Windows.Forms.Label

@@ -58,7 +58,7 @@ Public Class Form1
     End Sub
 
     Private Sub scanButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles scanButton.Click
-        If (manulRadioButton.Checked = True) Then
+        If (manualRadioButton.Checked = True) Then
             AxScanner1.SelectImageSourceByIndex(CShort(imageSourceComboBox.SelectedIndex))
         Else
             ' A False result returns before duplex, feeder, DPI or area are applied.
