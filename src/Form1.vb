@@ -24,15 +24,13 @@ Public Class Form1
         pixelTypeComboBox.Items.Add("True Color")
         pixelTypeComboBox.SelectedIndex = 0
 
-        Dim selectItem As Integer
-
-        selectItem = AxScanner1.GetNumImageSources()
-        For i As Integer = 0 To selectItem - 1
+        Dim sourceCount As Integer = AxScanner1.GetNumImageSources()
+        For i As Integer = 0 To sourceCount - 1
             imageSourceComboBox.Items.Add(AxScanner1.GetImageSourceName(CShort(i)))
         Next
 
         ' With no sources the list stays empty and SelectedIndex stays at -1.
-        If selectItem > 0 Then
+        If sourceCount > 0 Then
             imageSourceComboBox.SelectedIndex = 0
         End If
 
