@@ -292,10 +292,8 @@ Public Class Form1
 
         saveFileDialog1.Filter = "PDF File (*.pdf)|*.pdf"
         If (saveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK) Then
-            Dim pdfResult As Integer
-            pdfResult = AxScanner1.OCR2SearchableMultipagePDF(saveFileDialog1.FileName, CShort(iLanguage), "dictfiles")
             ' Only a result of 1 counts as success; any other value is reported as a failure.
-            If (pdfResult = 1) Then
+            If (AxScanner1.OCR2SearchableMultipagePDF(saveFileDialog1.FileName, CShort(iLanguage), "dictfiles") = 1) Then
                 MessageBox.Show("Save completed")
             Else
                 MessageBox.Show("Save failed")
