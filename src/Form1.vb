@@ -71,13 +71,13 @@ Public Class Form1
         ' place.
         Select Case dPIComboBox.SelectedIndex
             Case 0
-                AxScanner1.DPI = CShort(96)
+                AxScanner1.DPI = 96
             Case 1
-                AxScanner1.DPI = CShort(200)
+                AxScanner1.DPI = 200
             Case 2
-                AxScanner1.DPI = CShort(300)
+                AxScanner1.DPI = 300
             Case 3
-                AxScanner1.DPI = CShort(600)
+                AxScanner1.DPI = 600
         End Select
 
         ' The Default entry at index 0 becomes -1, so Gray is 0, Black & White 1 and True Color 2.
@@ -87,11 +87,7 @@ Public Class Form1
         ' Use Default is checked at design time, so an all-zero area is sent unless the user
         ' unchecks it. The form labels the manual values in inches.
         If (captureAreaCheckBox.Checked = False) Then
-            Dim AreaLeft As Double = Convert.ToDouble(captureLeft.Value)
-            Dim AreaTop As Double = Convert.ToDouble(captureTop.Value)
-            Dim AreaWidth As Double = Convert.ToDouble(captureWidth.Value)
-            Dim AreaHeight As Double = Convert.ToDouble(captureHeight.Value)
-            AxScanner1.SetCaptureArea(AreaLeft, AreaTop, AreaWidth, AreaHeight)
+            AxScanner1.SetCaptureArea(captureLeft.Value, captureTop.Value, captureWidth.Value, captureHeight.Value)
         Else
             AxScanner1.SetCaptureArea(0, 0, 0, 0)
         End If
@@ -164,7 +160,7 @@ Public Class Form1
         If (AxScanner1.IsHandleCreated) Then
             AxScanner1.View = 8
             ' The box holds a percentage, so 150.00 becomes a ViewSize of 1.5.
-            AxScanner1.ViewSize = Convert.ToDouble(userDefineNumericUpDown.Value / 100)
+            AxScanner1.ViewSize = userDefineNumericUpDown.Value / 100
         End If
     End Sub
 
@@ -306,23 +302,23 @@ Public Class Form1
     ''' -1 to 1, contrast 0.1 to 4, saturation 0 to 3, hue -180 to 180 and gamma 0.1 to 4.
     ''' </summary>
     Private Sub brightnessButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles brightnessButton.Click
-        AxScanner1.Brightness = Convert.ToDouble(brightness.Value)
+        AxScanner1.Brightness = brightness.Value
     End Sub
 
     Private Sub contrastButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles contrastButton.Click
-        AxScanner1.Contrast = Convert.ToDouble(contrast.Value)
+        AxScanner1.Contrast = contrast.Value
     End Sub
 
     Private Sub saturationButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles saturationButton.Click
-        AxScanner1.Saturation = Convert.ToDouble(saturation.Value)
+        AxScanner1.Saturation = saturation.Value
     End Sub
 
     Private Sub hueButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hueButton.Click
-        AxScanner1.Hue = Convert.ToDouble(hue.Value)
+        AxScanner1.Hue = hue.Value
     End Sub
 
     Private Sub gammaButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles gammaButton.Click
-        AxScanner1.Gamma = Convert.ToDouble(gamma.Value)
+        AxScanner1.Gamma = gamma.Value
     End Sub
 
     Private Sub AxScanner1_OCRRecognized(ByVal sender As System.Object, ByVal e As AxSCANNERLib._DScannerEvents_OCRRecognizedEvent) Handles AxScanner1.OCRRecognized
